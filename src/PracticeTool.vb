@@ -292,10 +292,11 @@ Public Class PracticeTool
         Solution.Text = ""
 
         ' Show results
-        If m_totalQuestions < m_practiceSet.Count Then m_totalQuestions -= 1
+        If m_totalQuestions > TestProgress.Value Then m_totalQuestions -= 1
 
         ' The question on screen when Stop is pressed was counted but not answered, so the line
-        ' above drops it. After a full set, the count equals the set size and is left unchanged.
+        ' above drops it. After a full set, every question was answered and the count is left
+        ' unchanged.
         If m_totalQuestions > 0 Then
             ' "/" divides as floating point, and assigning to Integer rounds. Example: 7 of 9
             ' gives 77.78, stored as 78.

@@ -336,6 +336,20 @@ Public Class PracticeToolTests
     End Sub
 
     <Fact>
+    Public Sub StopDropsTheUnansweredQuestion()
+        Store("PracticeNumbers", "7")
+        Store("PracticeRange", "2")
+        Dim form As PracticeTool = Open()
+        form.ButtonGo.PerformClick()
+        Answer(form, "7")
+
+        form.ButtonGo.PerformClick()
+
+        Assert.Equal("Score: 100%", form.LabelIncorrect.Text)
+        Assert.Equal("&Go!", form.ButtonGo.Text)
+    End Sub
+
+    <Fact>
     Public Sub MusicFollowsItsSettings()
         Store("BackgroundMusicAlwaysOn", "True")
         Dim form As PracticeTool = Open()
