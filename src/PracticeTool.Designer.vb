@@ -215,7 +215,7 @@ Partial Class PracticeTool
         '
         Me.LabelScore.Location = New System.Drawing.Point(345, 116)
         Me.LabelScore.Name = "LabelScore"
-        Me.LabelScore.Size = New System.Drawing.Size(67, 13)
+        Me.LabelScore.Size = New System.Drawing.Size(67, 14)
         Me.LabelScore.TabIndex = 8
         Me.LabelScore.Text = "0 / 0"
         Me.LabelScore.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
