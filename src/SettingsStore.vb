@@ -1,3 +1,5 @@
+Imports System.Configuration
+
 ''' <summary>
 ''' The program's settings, kept as appSettings in its configuration file (PracticeTool.exe.config
 ''' beside the program).

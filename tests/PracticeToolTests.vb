@@ -1,6 +1,6 @@
+Imports System.Configuration
 Imports System.Media
 Imports System.Reflection
-Imports System.Threading
 
 ''' <summary>
 ''' Drives the PracticeTool form as the program creates it, one test a job of shared/JOBS.md, then
@@ -46,7 +46,7 @@ Public Class PracticeToolTests
 
         Do Until condition() OrElse Date.Now > deadline
             Application.DoEvents()
-            Thread.Sleep(5)
+            Threading.Thread.Sleep(5)
         Loop
 
         Assert.True(condition())
@@ -274,17 +274,19 @@ Public Class PracticeToolTests
             Store("PracticeNumbers", "7")
             Store("PracticeRange", "2")
             Dim form As PracticeTool = Open()
-            ' Fresh players on the clips beside the tests: a player loads its clip when it first plays.
+            ' Fresh players on the clips beside the tests, so that IsLoadCompleted tells which ones played.
             Dim sounds() As SoundPlayer = GetType(PracticeTool).GetField("m_sounds", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
             Dim clipFolder As String = IO.Path.Combine(IO.Path.GetDirectoryName(ProgramPath), "Audio")
 
-            For Each name As String In {"Correct", "Incorrect", "LowScore", "GoodScore", "PerfectScore"}
-                sounds(Array.IndexOf(sounds, sounds.First(Function(s) s.SoundLocation.EndsWith(name & ".wav")))) = New SoundPlayer(IO.Path.Combine(clipFolder, name & ".wav"))
+            For index As Integer = 0 To sounds.Length - 1
+                sounds(index) = New SoundPlayer(IO.Path.Combine(clipFolder, sounds(index).SoundLocation.Split("\"c).Last()))
             Next
 
             form.ButtonGo.PerformClick()
             Answer(form, "7")
             Answer(form, "15")
+            ' A player loads its clip on a thread of its own once Play is called.
+            WaitFor(Function() sounds.Take(3).All(Function(s) s.IsLoadCompleted = enabled))
 
             Assert.Equal({enabled, enabled, enabled, False, False}, sounds.Select(Function(s) s.IsLoadCompleted).ToArray())
             form.Close()
