@@ -282,13 +282,19 @@ Public Class PracticeToolTests
                 sounds(index) = New SoundPlayer(IO.Path.Combine(clipFolder, sounds(index).SoundLocation.Split("\"c).Last()))
             Next
 
-            form.ButtonGo.PerformClick()
-            Answer(form, "7")
-            Answer(form, "15")
-            ' A player loads its clip on a thread of its own once Play is called.
-            WaitFor(Function() sounds.Take(3).All(Function(s) s.IsLoadCompleted = enabled))
+            Try
+                form.ButtonGo.PerformClick()
+                Answer(form, "7")
+                Answer(form, "15")
+                ' A player loads its clip on a thread of its own once Play is called.
+                WaitFor(Function() sounds.Take(3).All(Function(s) s.IsLoadCompleted = enabled))
 
-            Assert.Equal({enabled, enabled, enabled, False, False}, sounds.Select(Function(s) s.IsLoadCompleted).ToArray())
+                Assert.Equal({enabled, enabled, enabled, False, False}, sounds.Select(Function(s) s.IsLoadCompleted).ToArray())
+            Finally
+                ' Without a sound card, Mono's player keeps a thread busy on its clip until it is stopped.
+                Array.ForEach(sounds, Sub(sound) sound.Stop())
+            End Try
+
             form.Close()
         Next
     End Sub
