@@ -200,8 +200,8 @@ Public Class PracticeTool
     End Sub
 
     ''' <summary>
-    ''' A "-" selects an inclusive range; otherwise the text is split on commas. Duplicates are
-    ''' kept, so "7,7" drills the 7 table twice. Example: "5 - 9" gives 5, 6, 7, 8, 9.
+    ''' A "-" selects an inclusive range; otherwise the text is split on commas and spaces.
+    ''' Duplicates are kept, so "7,7" drills the 7 table twice. Example: "5 - 9" gives 5, 6, 7, 8, 9.
     ''' </summary>
     Private Function GetPracticeNumbers(ByVal inputNumbers As String) As Integer()
         Dim practiceNumbers As New List(Of Integer)
@@ -220,8 +220,8 @@ Public Class PracticeTool
                 practiceNumbers.Add(number)
             Next
         Else
-            ' A list of numbers, e.g. "7,8,9"
-            Dim numberParts() As String = inputNumbers.Split(","c)
+            ' A list of numbers, e.g. "7,8,9" or "7 8,"; empty parts are skipped
+            Dim numberParts() As String = inputNumbers.Split(New Char() {","c, " "c}, StringSplitOptions.RemoveEmptyEntries)
 
             For numberIndex As Integer = 0 To numberParts.Length - 1
                 practiceNumbers.Add(Integer.Parse(numberParts(numberIndex).Trim()))

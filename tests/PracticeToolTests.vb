@@ -321,6 +321,7 @@ Public Class PracticeToolTests
     Public Sub DrillBuildsQuestionsFromListsAndRanges()
         Assert.Equal({"7 x 1 =", "7 x 2 =", "8 x 1 =", "8 x 2 ="}, Drill("7,8", "2"))
         Assert.Equal({"5 x 1 =", "6 x 1 =", "7 x 1 =", "8 x 1 =", "9 x 1 ="}, Drill("9-5", "1"))
+        Assert.Equal({"7 x 1 =", "8 x 1 ="}, Drill("7 8,", "1"))
 
         Store("IncludeZeroInRange", "True")
         Assert.Equal({"7 x 0 =", "7 x 1 ="}, Drill("7", "1"))
