@@ -347,12 +347,12 @@ Public Class PracticeTool
                 LabelCorrect.Visible = True
                 ' The wrong-answer delay is longer so the shown answer can be read: 600 ms against
                 ' 1800 ms by default.
-                m_nextExpressionDelay.Interval = CDbl(m_correctAnswerDelay)
+                m_nextExpressionDelay.Interval = m_correctAnswerDelay
                 PlaySound(Sound.Correct)
             Else
                 LabelIncorrect.Text = "Incorrect, = " & answer
                 LabelIncorrect.Visible = True
-                m_nextExpressionDelay.Interval = CDbl(m_incorrectAnswerDelay)
+                m_nextExpressionDelay.Interval = m_incorrectAnswerDelay
                 PlaySound(Sound.Incorrect)
             End If
 
