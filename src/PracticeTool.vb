@@ -536,13 +536,12 @@ Public Class PracticeTool
     End Sub
 
     Private Sub m_nextExpressionDelay_Elapsed(sender As Object, e As System.Timers.ElapsedEventArgs) Handles m_nextExpressionDelay.Elapsed
-        ' Invoke blocks the timer thread until the UI call returns. CrossAppDomainDelegate serves
-        ' only as a parameterless Sub delegate type.
-        Invoke(New CrossAppDomainDelegate(AddressOf ShowNextExpression))
+        ' Invoke blocks the timer thread until the UI call returns.
+        Invoke(New MethodInvoker(AddressOf ShowNextExpression))
     End Sub
 
     Private Sub m_countDownTimer_Elapsed(sender As Object, e As ElapsedEventArgs) Handles m_countDownTimer.Elapsed
-        Invoke(New CrossAppDomainDelegate(AddressOf DecrementCountDown))
+        Invoke(New MethodInvoker(AddressOf DecrementCountDown))
     End Sub
 
 #End Region
