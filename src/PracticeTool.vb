@@ -254,8 +254,8 @@ Public Class PracticeTool
         For practiceNumberIndex As Integer = 0 To practiceNumbers.Length - 1
             ' Multipliers run from 0 or 1 up to the range inclusive. Example: "7,8" with range 12
             ' and no zero gives 24 questions.
-            For multiplierIndex As Integer = IIf(m_includeZeroInRange, 0, 1) To practiceRange
-                m_practiceSet.Add(New Integer() {practiceNumbers(practiceNumberIndex), multiplierIndex})
+            For multiplier As Integer = IIf(m_includeZeroInRange, 0, 1) To practiceRange
+                m_practiceSet.Add(New Integer() {practiceNumbers(practiceNumberIndex), multiplier})
             Next
         Next
 
